@@ -1,0 +1,126 @@
+Option Strict On
+
+''' <summary>
+''' Builds a two-column-pair tax table from four text boxes, while each box's Validating handler
+''' reports non-numeric entries.
+''' </summary>
+Public Class frmMain
+
+    Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
+        Dim decMin As Double
+        Dim decMax As Double
+        Dim decIncrement As Double
+        Dim intRecordsCount As Integer
+        Dim intLoop As Integer
+        Dim decTax As Double
+        Dim decAmount As Double
+        Dim intLoop2 As Integer
+        Dim decRate As Double
+
+        'Get values from textboxes
+        Try
+            ' All four values are parsed before anything changes, so one unparsable entry leaves
+            ' the current grid as it was.
+            decMin = Convert.ToDouble(txtStartingValue.Text)
+            decMax = Convert.ToDouble(txtEndingValue.Text)
+            decIncrement = Convert.ToDouble(txtIncrement.Text)
+            decRate = Convert.ToDouble(txtRate.Text)
+        Catch ex As Exception
+            'Don't do anything, Textbox Validating event will take care of error messages
+            Exit Sub
+        End Try
+
+        'Check if decMin is less than decMax
+        If decMin >= decMax Then
+            ' Equal values are rejected too, not just a start above the end.
+            MessageBox.Show("Minimum value must be less than maximum value", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+
+        'Find number of records in the grid
+        intRecordsCount = Convert.ToInt32((decMax - decMin) / decIncrement)
+
+        'Calculate number of rows as Loop Counter
+        intLoop = Convert.ToInt32(intRecordsCount / 2)
+
+        'Clear Grid
+        dgvTable.Rows.Clear()
+        ' Columns are rebuilt on every click so repeated calculations don't keep adding four more.
+        dgvTable.Columns.Clear()
+
+        'Add Column Headers
+        dgvTable.Columns.Add("Amount1", "Amount")
+        dgvTable.Columns.Add("Tax1", "Tax")
+        dgvTable.Columns.Add("Amount1", "Amount")
+        dgvTable.Columns.Add("Tax2", "Tax")
+
+        ' make grid table structure to hold records
+        dgvTable.Rows.Add(intLoop)
+
+        'looping to fill the table
+        decAmount = decMin
+        ' With the defaults, (100 - 10) / 1 gives 90 records and 45 rows. Convert.ToInt32 rounds
+        ' halves to even, so 91 records also give 46. The loop runs intLoop + 1 times, filling
+        ' 10.00 through 55.00 in the left pair.
+        For intLoop2 = 0 To intLoop
+            'adding first set of records
+            dgvTable.Rows(intLoop2).Cells(0).Value = decAmount.ToString("c")
+            ' At the default rate, 10.00 * 0.08 gives 0.80, shown in the current culture's
+            ' currency format.
+            decTax = decAmount * decRate
+            dgvTable.Rows(intLoop2).Cells(1).Value = decTax.ToString("c")
+            decAmount += decIncrement
+        Next
+
+        ' decAmount is not reset, so the right pair continues from the amount after the last left
+        ' entry.
+        For intLoop2 = 0 To intLoop
+            'adding second set of records
+            dgvTable.Rows(intLoop2).Cells(2).Value = decAmount.ToString("c")
+            decTax = decAmount * decRate
+            dgvTable.Rows(intLoop2).Cells(3).Value = decTax.ToString("c")
+            decAmount += decIncrement
+        Next
+    End Sub
+
+    Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
+        ' Only rows are removed; the four column headers stay until the next calculation.
+        dgvTable.Rows.Clear()
+    End Sub
+
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Setting e.Cancel keeps focus in the box until its text is numeric.
+    ''' </summary>
+    Private Sub txtEndingValue_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtEndingValue.Validating
+        If Not IsNumeric(txtEndingValue.Text) Then
+            MessageBox.Show("Ending value must be numeric", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+        End If
+    End Sub
+
+    Private Sub txtIncrement_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtIncrement.Validating
+        If Not IsNumeric(txtIncrement.Text) Then
+            MessageBox.Show("Increment must be numeric", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+        End If
+    End Sub
+
+    Private Sub txtRate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtRate.Validating
+        If Not IsNumeric(txtRate.Text) Then
+            MessageBox.Show("Rate must be numeric", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+        End If
+    End Sub
+
+    Private Sub txtStartingValue_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtStartingValue.Validating
+        If Not IsNumeric(txtStartingValue.Text) Then
+            MessageBox.Show("Starting value must be numeric", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+        End If
+    End Sub
+
+End Class
