@@ -55,11 +55,11 @@ Public Class frmMain
         dgvTable.Columns.Add("Tax2", "Tax")
 
         ' make grid table structure to hold records
-        dgvTable.Rows.Add(intLoop)
+        dgvTable.Rows.Add(intLoop + 1)
 
         'looping to fill the table
         decAmount = decMin
-        ' With the defaults, (100 - 10) / 1 gives 90 records and 45 rows. Convert.ToInt32 rounds
+        ' With the defaults, (100 - 10) / 1 gives 90 records and an intLoop of 45. Convert.ToInt32 rounds
         ' halves to even, so 91 records also give 46. The loop runs intLoop + 1 times, filling
         ' 10.00 through 55.00 in the left pair.
         For intLoop2 = 0 To intLoop
