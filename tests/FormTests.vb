@@ -39,7 +39,7 @@ Public Class FormTests
     End Function
 
     <Fact>
-    Public Sub StartShowsMainWindowAndStaysUp()
+    Public Sub StartKeepsProgramRunning()
         Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Ch08HandsOnProject3.exe")
         Dim info As New ProcessStartInfo("mono", """" & exe & """") With {.UseShellExecute = False, .RedirectStandardError = True}
         Using program = Process.Start(info)
