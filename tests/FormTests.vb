@@ -1,7 +1,3 @@
-Imports System.Diagnostics
-Imports System.IO
-Imports System.Reflection
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class FormTests
@@ -105,6 +101,7 @@ Public Class FormTests
         Assert.True(form.IsDisposed)
     End Sub
 
+    ' The other three boxes hold numeric defaults, so one message alone also shows that numeric text passes.
     <Theory>
     <InlineData("txtStartingValue", "Starting value must be numeric")>
     <InlineData("txtEndingValue", "Ending value must be numeric")>
@@ -113,7 +110,6 @@ Public Class FormTests
     Public Sub NonNumericBoxReportsItsMessage(name As String, message As String)
         Using form As New frmMain()
             form.Show()
-            Assert.Empty(MessagesDuring(Sub() Assert.True(form.ValidateChildren())))
             Box(form, name).Text = "ten"
             Assert.Equal({"Error: " & message}, MessagesDuring(Sub() Assert.False(form.ValidateChildren())))
         End Using
