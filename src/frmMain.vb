@@ -37,6 +37,11 @@ Public Class frmMain
             Exit Sub
         End If
 
+        If decIncrement <= 0 Then
+            MessageBox.Show("Increment must be greater than zero", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+
         'Find number of records in the grid
         intRecordsCount = Convert.ToInt32((decMax - decMin) / decIncrement)
 

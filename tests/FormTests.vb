@@ -71,6 +71,10 @@ Public Class FormTests
             Assert.Equal({"Error: Minimum value must be less than maximum value"}, MessagesDuring(Sub() Click(form, "btnCalculate")))
             Assert.Equal(rows, table.Rows.Count)
             Box(form, "txtStartingValue").Text = "10.00"
+            Box(form, "txtIncrement").Text = "0"
+            Assert.Equal({"Error: Increment must be greater than zero"}, MessagesDuring(Sub() Click(form, "btnCalculate")))
+            Assert.Equal(rows, table.Rows.Count)
+            Box(form, "txtIncrement").Text = "1"
             Box(form, "txtRate").Text = "abc"
             Assert.Empty(MessagesDuring(Sub() Click(form, "btnCalculate")))
             Assert.Equal(rows, table.Rows.Count)
