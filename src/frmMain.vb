@@ -78,8 +78,8 @@ Public Class frmMain
         Next
 
         ' decAmount is not reset, so the right pair continues from the amount after the last left
-        ' entry.
-        For intLoop2 = 0 To intLoop
+        ' entry and takes the remaining intRecordsCount - intLoop amounts, ending at the ending value.
+        For intLoop2 = 0 To intRecordsCount - intLoop - 1
             'adding second set of records
             dgvTable.Rows(intLoop2).Cells(2).Value = decAmount.ToString("c")
             decTax = decAmount * decRate

@@ -57,6 +57,7 @@ Public Class FormTests
             Dim last = table.Rows.Cast(Of DataGridViewRow)().Last(Function(r) Not r.IsNewRow)
             Assert.Equal((55.0).ToString("c"), last.Cells(0).Value)
             Assert.Equal((55.0 * 0.08).ToString("c"), last.Cells(1).Value)
+            Assert.Null(last.Cells(2).Value)
         End Using
     End Sub
 
