@@ -5,7 +5,8 @@ Option Explicit On
 Public Class InputValidation
 
     ''' <summary>
-    ''' Any text containing a period counts as non-integer, so "5.0" is rejected. Non-numeric text
+    ''' Any text containing a period counts as non-integer, so "5.0" is rejected, and so is numeric
+    ''' text that an Integer can't hold or read, such as "99999999999" or "1e3". Non-numeric text
     ''' falls through and returns False, the Boolean default.
     ''' </summary>
     Public Shared Function IsInteger(ByVal arg As String) As Boolean
@@ -13,7 +14,7 @@ Public Class InputValidation
             If arg.IndexOf(".") >= 0 Then
                 Return False
             Else
-                Return True
+                Return Integer.TryParse(arg, Nothing)
             End If
         End If
     End Function

@@ -13,6 +13,11 @@ Public Class InputValidationTests
     End Sub
 
     <Fact>
+    Public Sub IsPositiveIntegerRejectsNumbersIntegerCannotHold()
+        Assert.False(InputValidation.IsPositiveInteger("99999999999"))
+    End Sub
+
+    <Fact>
     Public Sub IsIntegerInRangeIncludesBothBounds()
         Assert.True(InputValidation.IsIntegerInRange("1", 1, 10))
         Assert.True(InputValidation.IsIntegerInRange("10", 1, 10))
