@@ -78,7 +78,7 @@ Public Class frmMain
         Next
 
         ' decAmount is not reset, so the right pair continues from the amount after the last left
-        ' entry and takes the remaining intRecordsCount - intLoop amounts, ending at the ending value.
+        ' entry and takes the remaining intRecordsCount - intLoop amounts, intRecordsCount + 1 in all.
         For intLoop2 = 0 To intRecordsCount - intLoop - 1
             'adding second set of records
             dgvTable.Rows(intLoop2).Cells(2).Value = decAmount.ToString("c")
