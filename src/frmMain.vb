@@ -7,43 +7,43 @@ Option Strict On
 Public Class frmMain
 
     Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
-        Dim decMin As Double
-        Dim decMax As Double
-        Dim decIncrement As Double
+        Dim dblMin As Double
+        Dim dblMax As Double
+        Dim dblIncrement As Double
         Dim intRecordsCount As Integer
         Dim intLoop As Integer
-        Dim decTax As Double
-        Dim decAmount As Double
+        Dim dblTax As Double
+        Dim dblAmount As Double
         Dim intLoop2 As Integer
-        Dim decRate As Double
+        Dim dblRate As Double
 
         'Get values from textboxes
         Try
             ' All four values are parsed before anything changes, so one unparsable entry leaves
             ' the current grid as it was.
-            decMin = Convert.ToDouble(txtStartingValue.Text)
-            decMax = Convert.ToDouble(txtEndingValue.Text)
-            decIncrement = Convert.ToDouble(txtIncrement.Text)
-            decRate = Convert.ToDouble(txtRate.Text)
+            dblMin = Convert.ToDouble(txtStartingValue.Text)
+            dblMax = Convert.ToDouble(txtEndingValue.Text)
+            dblIncrement = Convert.ToDouble(txtIncrement.Text)
+            dblRate = Convert.ToDouble(txtRate.Text)
         Catch ex As Exception
             'Don't do anything, Textbox Validating event will take care of error messages
             Exit Sub
         End Try
 
-        'Check if decMin is less than decMax
-        If decMin >= decMax Then
+        'Check if dblMin is less than dblMax
+        If dblMin >= dblMax Then
             ' Equal values are rejected too, not just a start above the end.
             MessageBox.Show("Minimum value must be less than maximum value", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
 
-        If decIncrement <= 0 Then
+        If dblIncrement <= 0 Then
             MessageBox.Show("Increment must be greater than zero", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
 
         'Find number of records in the grid
-        intRecordsCount = Convert.ToInt32((decMax - decMin) / decIncrement)
+        intRecordsCount = Convert.ToInt32((dblMax - dblMin) / dblIncrement)
 
         'Calculate number of rows as Loop Counter
         intLoop = Convert.ToInt32(intRecordsCount / 2)
@@ -63,28 +63,28 @@ Public Class frmMain
         dgvTable.Rows.Add(intLoop + 1)
 
         'looping to fill the table
-        decAmount = decMin
+        dblAmount = dblMin
         ' With the defaults, (100 - 10) / 1 gives 90 records and an intLoop of 45. Convert.ToInt32 rounds
         ' halves to even, so 91 records also give 46. The loop runs intLoop + 1 times, filling
         ' 10.00 through 55.00 in the left pair.
         For intLoop2 = 0 To intLoop
             'adding first set of records
-            dgvTable.Rows(intLoop2).Cells(0).Value = decAmount.ToString("c")
+            dgvTable.Rows(intLoop2).Cells(0).Value = dblAmount.ToString("c")
             ' At the default rate, 10.00 * 0.08 gives 0.80, shown in the current culture's
             ' currency format.
-            decTax = decAmount * decRate
-            dgvTable.Rows(intLoop2).Cells(1).Value = decTax.ToString("c")
-            decAmount += decIncrement
+            dblTax = dblAmount * dblRate
+            dgvTable.Rows(intLoop2).Cells(1).Value = dblTax.ToString("c")
+            dblAmount += dblIncrement
         Next
 
-        ' decAmount is not reset, so the right pair continues from the amount after the last left
+        ' dblAmount is not reset, so the right pair continues from the amount after the last left
         ' entry and takes the remaining intRecordsCount - intLoop amounts, intRecordsCount + 1 in all.
         For intLoop2 = 0 To intRecordsCount - intLoop - 1
             'adding second set of records
-            dgvTable.Rows(intLoop2).Cells(2).Value = decAmount.ToString("c")
-            decTax = decAmount * decRate
-            dgvTable.Rows(intLoop2).Cells(3).Value = decTax.ToString("c")
-            decAmount += decIncrement
+            dgvTable.Rows(intLoop2).Cells(2).Value = dblAmount.ToString("c")
+            dblTax = dblAmount * dblRate
+            dgvTable.Rows(intLoop2).Cells(3).Value = dblTax.ToString("c")
+            dblAmount += dblIncrement
         Next
     End Sub
 
