@@ -56,7 +56,7 @@ Public Class frmMain
         'Add Column Headers
         dgvTable.Columns.Add("Amount1", "Amount")
         dgvTable.Columns.Add("Tax1", "Tax")
-        dgvTable.Columns.Add("Amount1", "Amount")
+        dgvTable.Columns.Add("Amount2", "Amount")
         dgvTable.Columns.Add("Tax2", "Tax")
 
         ' make grid table structure to hold records
